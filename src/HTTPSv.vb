@@ -1,0 +1,178 @@
+Imports System.IO
+Imports System.Net.Sockets
+Imports System.Text.RegularExpressions
+
+Public Class HTTPSv
+
+    Public Shared SendData As String
+    Public Shared ResHead As String
+    Public Shared IndexStr As String
+    Public Shared ArtData As String
+
+    Private Client As TcpClient
+    Public Sub New(ByVal CliPos As TcpClient)
+        Client = CliPos
+        Dim th As New System.Threading.Thread(AddressOf Me.HTTPSend)
+        th.Start()
+    End Sub
+
+    Sub HTTPSend()
+
+
+        'Stream を取得する
+        Dim ns As NetworkStream = Client.GetStream()
+        '要求を受信する
+        Dim resBody() As Byte
+        Dim connectType As String
+        Try
+            Dim resBytes(1024) As Byte
+            Dim resSize As Integer = ns.Read(resBytes, 0, resBytes.Length)
+            ResHead = System.Text.Encoding.GetEncoding(932).GetString(resBytes)
+        Catch e As IOException
+            Return
+        End Try
+
+        Dim reReq As New Regex("^GET(?<url>.*?)HTTP")
+        Dim reqMatch = reReq.Match(ResHead)
+
+        '取得するファイルのパスを取得
+        Dim reqPath = reqMatch.Groups("url").Value.Trim()
+        Dim Status = "200 OK"
+        If ResHead.Length = 0 Then
+            Return
+        End If
+
+        If reqPath <> "/" Then
+            Dim fileName As String = My.Settings.CurDir & reqPath.Replace("/"c, "\"c) 'パス区切りを置換 
+            fileName = System.Uri.UnescapeDataString(fileName) 'エスケープ解除
+            If IsUnderBase(My.Settings.CurDir, fileName) AndAlso System.IO.File.Exists(fileName) Then
+
+                connectType = "application/octet-stream"
+                Dim regSubKey As Microsoft.Win32.RegistryKey = _
+                    Microsoft.Win32.Registry.ClassesRoot.OpenSubKey( _
+                        System.IO.Path.GetExtension(fileName))
+                If regSubKey IsNot Nothing Then
+                    Dim obj As Object = regSubKey.GetValue("Content Type")
+                    If obj IsNot Nothing Then
+                        connectType = CStr(obj)
+                    End If
+                End If
+                Dim appPathInvlChars() As Char = System.IO.Path.GetInvalidFileNameChars()
+                Dim appFileName As String = System.IO.Path.GetFileName(fileName)
+                If (appFileName.IndexOfAny(appPathInvlChars)) < 0 Then
+                    resBody = IO.File.ReadAllBytes(fileName)
+                Else
+                    Status = "404 Not Found"
+                    resBody = System.Text.Encoding.UTF8.GetBytes("Not Found")
+                End If
+            Else
+                Status = "404 Not Found"
+                resBody = System.Text.Encoding.UTF8.GetBytes("<html><head><title>Error: HTTP 404 Not Found.</title></head><body><h1>HTTP 404 Not Found.</h1><hr><i>" & reqPath & "</i> はこのサーバー内に存在しませんでした。</body></html>")
+                connectType = "text/html"
+            End If
+        Else
+
+
+            'index
+            connectType = "text/html"
+            Dim CharSet As String = "UTF-8"
+
+            '先にインデックスをレンダリングして、文字エンコーディングを決定する
+            Dim re As Regex
+            Dim match2 As Match
+
+            re = New Regex("charset\=(?<CharSet>.[a-z|A-Z|0-9].*?)[""|>]", RegexOptions.IgnoreCase)
+            match2 = re.Match("" & ArtData)
+            CharSet = match2.Groups("CharSet").ToString().ToUpper()
+
+            Select Case CharSet
+                Case "EUC-JP"
+                    IndexStr = HTMLRend(My.Settings.HTMLHead, My.Settings.CSSAddr, ArtData, CharSet)
+                    resBody = System.Text.Encoding.GetEncoding(51932).GetBytes(IndexStr)
+                Case "SHIFT_JIS"
+                    IndexStr = HTMLRend(My.Settings.HTMLHead, My.Settings.CSSAddr, ArtData, CharSet)
+                    resBody = System.Text.Encoding.GetEncoding(932).GetBytes(IndexStr)
+                Case "UTF-8"
+                    IndexStr = HTMLRend(My.Settings.HTMLHead, My.Settings.CSSAddr, ArtData, CharSet)
+                    resBody = System.Text.Encoding.UTF8.GetBytes(IndexStr)
+                Case "ISO-2022-JP"
+                    IndexStr = HTMLRend(My.Settings.HTMLHead, My.Settings.CSSAddr, ArtData, CharSet)
+                    resBody = System.Text.Encoding.GetEncoding(50220).GetBytes(IndexStr)
+                Case Else
+                    'エンコード指定がない場合はUTF-8扱いとする
+                    CharSet = "UTF-8"
+                    IndexStr = HTMLRend(My.Settings.HTMLHead, My.Settings.CSSAddr, ArtData, CharSet)
+                    resBody = System.Text.Encoding.UTF8.GetBytes(IndexStr)
+            End Select
+
+        End If
+
+        Dim ipstr As String = Client.Client.RemoteEndPoint.ToString
+        ipstr = Mid(ipstr, 1, ipstr.IndexOf(":"c))
+
+        'IP制限の確認
+        Select Case My.Settings.ChkIP
+            Case 0
+                '制限なし
+            Case 1
+                'プライベートIPアドレスを許可
+                If ipstr.StartsWith(My.Settings.AccIP) = False And ipstr.StartsWith("127.0.0.1") = False Then
+                    Status = "403 Forbidden"
+                    resBody = System.Text.Encoding.UTF8.GetBytes("Access Denied to " & ipstr)
+                End If
+            Case 2
+                'ローカルホストのみ許可
+                If ipstr.StartsWith("127.0.0.1") = False Then
+                    Status = "403 Forbidden"
+                    resBody = System.Text.Encoding.UTF8.GetBytes("Access Denied to " & ipstr)
+                End If
+        End Select
+
+        SendData = "HTTP/1.1 " & Status & vbLf & _
+                   "Date: " & DateTime.UtcNow & vbLf & _
+                   "Server: " & Form1.SoftName & " " & Form1.SoftVer & vbLf & _
+                   "Connection: close" & vbLf & _
+                   "Content-Type: " & connectType & ";" & vbLf & vbLf
+
+        Dim resHeadBytes() As Byte = System.Text.Encoding.UTF8.GetBytes(SendData)
+
+        'レスポンスを送信する
+        Try
+            ns.Flush()
+            ns.Write(resHeadBytes, 0, resHeadBytes.Length)
+            ns.Write(resBody, 0, resBody.Length)
+            ns.Flush()
+        Catch e As IOException
+            Return
+        End Try
+
+        '閉じる
+        ns.Close()
+        Client.Close()
+
+    End Sub
+
+    Private Shared Function IsUnderBase(ByVal baseDir As String, ByVal target As String) As Boolean
+        Try
+            Dim root As String = System.IO.Path.GetFullPath(baseDir & "\")
+            If Not root.EndsWith("\") Then
+                root &= "\"
+            End If
+            Dim full As String = System.IO.Path.GetFullPath(target)
+            Return full.StartsWith(root, StringComparison.OrdinalIgnoreCase)
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+    Function HTMLRend(ByVal HTML As String, ByVal CSS As String, ByVal ArtData As String, ByVal CharSet As String) As String
+        If ArtData = "" Then
+            ArtData = My.Settings.ClipBlank
+        End If
+        Dim Buf As String = My.Settings.HTMLHead
+        Buf = Buf.Replace("@CSS@", CSS)
+        Buf = Buf.Replace("@Char@", CharSet)
+        Buf = Buf.Replace("@ArtText@", ArtData)
+        Return Buf
+    End Function
+End Class
