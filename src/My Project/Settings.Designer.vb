@@ -12,6 +12,14 @@ Namespace My
             End Get
         End Property
 
+        ' Mono saves a setting that still holds its default value as an empty value, so each value
+        ' is assigned before it is saved.
+        Private Sub MySettings_SettingsSaving(sender As Object, e As Global.System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
+            For Each value As Global.System.Configuration.SettingsPropertyValue In PropertyValues
+                value.PropertyValue = value.PropertyValue
+            Next
+        End Sub
+
         <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")> _
         Public Property CurDir() As String
             Get

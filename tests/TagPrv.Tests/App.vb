@@ -43,13 +43,18 @@ Public Class App
         Return True
     End Function
 
-    ''' <summary>Defaults, saved, with the test port and folder.</summary>
+    ''' <summary>Defaults from a new user.config, saved, with the test port and folder.</summary>
     Public Shared Sub ResetSettings()
-        My.Settings.Reset()
+        IO.File.Delete(UserConfig())
+        My.Settings.Reload()
         My.Settings.ServPort = Port
         My.Settings.CurDir = Dir
         My.Settings.Save()
     End Sub
+
+    Public Shared Function UserConfig() As String
+        Return Global.System.Configuration.ConfigurationManager.OpenExeConfiguration(Global.System.Configuration.ConfigurationUserLevel.PerUserRoamingAndLocal).FilePath
+    End Function
 
     Public Shared Sub Ui(action As Action)
         Form.Invoke(action)
@@ -105,6 +110,7 @@ Public Class App
     ''' <summary>GET path from the program's server, connecting from the given local address.</summary>
     Public Shared Function Fetch(path As String, Optional from As String = "127.0.0.1") As Response
         Using c As New TcpClient(New IPEndPoint(IPAddress.Parse(from), 0))
+            c.ReceiveTimeout = 10000
             c.Connect(IPAddress.Loopback, Port)
             Dim req = Text.Encoding.ASCII.GetBytes("GET " & path & " HTTP/1.1" & vbCrLf & "Host: 127.0.0.1" & vbCrLf & vbCrLf)
             Dim s = c.GetStream()
