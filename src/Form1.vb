@@ -351,7 +351,7 @@ Public Class Form1
 
             While True
                 'ブラウザへの接続
-                Dim cli As System.Net.Sockets.TcpClient = New System.Net.Sockets.TcpClient()
+                Dim cli As System.Net.Sockets.TcpClient
 
                 'クライアントが接続要求をしているか確認
                 If li.Pending() Then

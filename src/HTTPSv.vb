@@ -155,8 +155,8 @@ Public Class HTTPSv
     Private Shared Function IsUnderBase(ByVal baseDir As String, ByVal target As String) As Boolean
         Try
             Dim root As String = System.IO.Path.GetFullPath(baseDir & "\")
-            If Not root.EndsWith("\") Then
-                root &= "\"
+            If Not root.EndsWith(Path.DirectorySeparatorChar) Then
+                root &= Path.DirectorySeparatorChar
             End If
             Dim full As String = System.IO.Path.GetFullPath(target)
             Return full.StartsWith(root, StringComparison.OrdinalIgnoreCase)
