@@ -43,17 +43,28 @@ Public Class App
         Return True
     End Function
 
-    ''' <summary>Defaults from a new user.config, saved, with the test port and folder.</summary>
+    ''' <summary>Defaults, saved, with the test port and folder.</summary>
     Public Shared Sub ResetSettings()
-        IO.File.Delete(UserConfig())
-        My.Settings.Reload()
+        My.Settings.Reset()
         My.Settings.ServPort = Port
         My.Settings.CurDir = Dir
         My.Settings.Save()
     End Sub
 
-    Public Shared Function UserConfig() As String
-        Return Global.System.Configuration.ConfigurationManager.OpenExeConfiguration(Global.System.Configuration.ConfigurationUserLevel.PerUserRoamingAndLocal).FilePath
+    ''' <summary>Writes an executable shell script.</summary>
+    Public Shared Sub Script(path As String, body As String)
+        IO.File.WriteAllText(path, "#!/bin/sh" & vbLf & body & vbLf)
+        Process.Start("chmod", "+x """ & path & """").WaitForExit()
+    End Sub
+
+    ''' <summary>The text of a file that another process writes, once it is there.</summary>
+    Public Shared Function WaitForFile(path As String) As String
+        Dim until = Date.Now.AddSeconds(10)
+        While Date.Now < until AndAlso Not (IO.File.Exists(path) AndAlso New IO.FileInfo(path).Length > 0)
+            Thread.Sleep(50)
+        End While
+        Thread.Sleep(100)
+        Return IO.File.ReadAllText(path).Trim()
     End Function
 
     Public Shared Sub Ui(action As Action)
@@ -68,6 +79,16 @@ Public Class App
         p.StandardInput.BaseStream.Write(bytes, 0, bytes.Length)
         p.StandardInput.Close()
         p.WaitForExit()
+        ' xclip's background process takes the selection a moment later.
+        Dim until = Date.Now.AddSeconds(10)
+        Do
+            Dim read As New ProcessStartInfo("xclip", "-o -selection clipboard") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8}
+            Dim o = Process.Start(read)
+            Dim now = o.StandardOutput.ReadToEnd()
+            o.WaitForExit()
+            If now = clipText Then Exit Do
+            Thread.Sleep(50)
+        Loop While Date.Now < until
     End Sub
 
     ''' <summary>
