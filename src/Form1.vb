@@ -445,6 +445,9 @@ Public Class Form1
             ' On the preview page, with or without a fragment, NavOrRef picks navigate or refresh.
             ' Any other page, reached by a link, is always navigated back to the preview.
             If (NowURL = SrvAddr) Or NowURL.StartsWith(SrvAddr & "#") Then
+                ' IE_DocumentCompleted scrolls the reloaded page back to this offset. The root element
+                ' scrolls in standards mode and the body in quirks mode.
+                IEDocScroll = Math.Max(IE.Document.GetElementsByTagName("HTML")(0).ScrollTop, IE.Document.Body.ScrollTop)
                 If My.Settings.NavOrRef = False Then
                     IE.Navigate(SrvAddr)
                 End If
