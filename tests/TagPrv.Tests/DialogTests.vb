@@ -1,5 +1,11 @@
 Public Class DialogTests
     Inherits App
+    Implements IDisposable
+
+    ''' <summary>After each test: back to clipboard watch mode.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui(Sub() Form.FileWatchStatus = False)
+    End Sub
 
     <Fact>
     Public Sub SizeDialogSetsWidthAndKeepsEmptyHeight()
@@ -44,40 +50,32 @@ Public Class DialogTests
         Dim sjis = Text.Encoding.GetEncoding(932)
         Dim meta = "<meta http-equiv=""Content-Type"" content=""text/html; charset=Shift_JIS"">"
         IO.File.WriteAllText(file, meta & "<p>監視中の文書</p>", sjis)
-        Try
-            WatchFile(file, "auto")
-            Ui(Sub() Form.ClipLoad())
-            Dim page = Fetch("/").Text(932)
-            Assert.Contains("charset=SHIFT_JIS""", page)
-            Assert.Contains("<p>監視中の文書</p>", page)
+        WatchFile(file, "auto")
+        Ui(Sub() Form.ClipLoad())
+        Dim page = Fetch("/").Text(932)
+        Assert.Contains("charset=SHIFT_JIS""", page)
+        Assert.Contains("<p>監視中の文書</p>", page)
 
-            IO.File.WriteAllText(file, meta & "<p>書き換えた文書</p>", sjis)
-            IO.File.SetLastWriteTime(file, Date.Now.AddSeconds(5))
-            Ui(Sub() Form.ClipLoad())
-            Assert.Contains("<p>書き換えた文書</p>", Fetch("/").Text(932))
+        IO.File.WriteAllText(file, meta & "<p>書き換えた文書</p>", sjis)
+        IO.File.SetLastWriteTime(file, Date.Now.AddSeconds(5))
+        Ui(Sub() Form.ClipLoad())
+        Assert.Contains("<p>書き換えた文書</p>", Fetch("/").Text(932))
 
-            Clip("<u>clipboard again</u>")
-            Ui(Sub()
-                   Form.FileWatchStop.PerformClick()
-                   Form.ClipLoad()
-               End Sub)
-            Assert.Contains("<u>clipboard again</u>", Fetch("/").Text())
-        Finally
-            Ui(Sub() Form.FileWatchStatus = False)
-        End Try
+        Clip("<u>clipboard again</u>")
+        Ui(Sub()
+               Form.FileWatchStop.PerformClick()
+               Form.ClipLoad()
+           End Sub)
+        Assert.Contains("<u>clipboard again</u>", Fetch("/").Text())
     End Sub
 
     <Fact>
     Public Sub WatchedFileIsReadInTheChosenCharset()
         Dim file = IO.Path.Combine(Dir, "watch-euc.html")
         IO.File.WriteAllText(file, "<p>指定した文字コード</p>", Text.Encoding.GetEncoding(51932))
-        Try
-            WatchFile(file, "EUC-JP")
-            Ui(Sub() Form.ClipLoad())
-            Assert.Contains("<p>指定した文字コード</p>", Fetch("/").Text())
-        Finally
-            Ui(Sub() Form.FileWatchStatus = False)
-        End Try
+        WatchFile(file, "EUC-JP")
+        Ui(Sub() Form.ClipLoad())
+        Assert.Contains("<p>指定した文字コード</p>", Fetch("/").Text())
     End Sub
 
     <Fact>
