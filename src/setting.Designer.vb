@@ -163,7 +163,7 @@ Partial Class setting
         '
         'OK_Button
         '
-        Me.OK_Button.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.OK_Button.DialogResult = System.Windows.Forms.DialogResult.None
         Me.OK_Button.Dock = System.Windows.Forms.DockStyle.Fill
         Me.OK_Button.Location = New System.Drawing.Point(3, 3)
         Me.OK_Button.Name = "OK_Button"

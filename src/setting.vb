@@ -83,8 +83,8 @@ Public Class setting
         ' AndAlso is required: the comparison converts the text to a number, so it must only run
         ' after IsNumeric has accepted it.
         If IsNumeric(SvP.Text) AndAlso SvP.Text < 65536 Then
-            ' OK_Button's designer DialogResult is Cancel, so OK has to be assigned here for the
-            ' caller to see it.
+            ' OK_Button sets no DialogResult of its own, so that a bad port keeps the dialog open;
+            ' OK is assigned here for the caller to see it.
             DialogResult = Windows.Forms.DialogResult.OK
             Form1.SetSave("set")
             Me.Close()

@@ -43,8 +43,15 @@ Public Class SettingTests
                                    My.Forms.setting.SvP.Text = "abc"
                                    My.Forms.setting.ExtBro1.Text = "/changed"
                                    My.Forms.setting.OK_Button.PerformClick()
-                                   visible = My.Forms.setting.Visible
-                                   My.Forms.setting.Cancel_Button.PerformClick()
+                                   ' Looked at on a timer message, once the modal loop has acted on the
+                                   ' click (Mono runs a BeginInvoke before the loop looks again).
+                                   Dim later As New Windows.Forms.Timer() With {.Interval = 100}
+                                   AddHandler later.Tick, Sub()
+                                                              later.Dispose()
+                                                              visible = My.Forms.setting.Visible
+                                                              My.Forms.setting.Cancel_Button.PerformClick()
+                                                          End Sub
+                                   later.Start()
                                End Sub)
         My.Settings.Reload()
         Assert.Equal(1, boxes)
