@@ -4,9 +4,9 @@ Imports System.Text.RegularExpressions
 
 Public Class HTTPSv
 
-    Public Shared SendData As String
-    Public Shared ResHead As String
-    Public Shared IndexStr As String
+    Public SendData As String
+    Public ResHead As String
+    Public IndexStr As String
     Public Shared ArtData As String
 
     Private Client As TcpClient
@@ -27,8 +27,9 @@ Public Class HTTPSv
         Try
             Dim resBytes(1024) As Byte
             Dim resSize As Integer = ns.Read(resBytes, 0, resBytes.Length)
-            ResHead = System.Text.Encoding.GetEncoding(932).GetString(resBytes)
+            ResHead = System.Text.Encoding.GetEncoding(932).GetString(resBytes, 0, resSize)
         Catch e As IOException
+            Client.Close()
             Return
         End Try
 
@@ -39,6 +40,7 @@ Public Class HTTPSv
         Dim reqPath = reqMatch.Groups("url").Value.Trim()
         Dim Status = "200 OK"
         If ResHead.Length = 0 Then
+            Client.Close()
             Return
         End If
 
@@ -60,14 +62,19 @@ Public Class HTTPSv
                 Dim appPathInvlChars() As Char = System.IO.Path.GetInvalidFileNameChars()
                 Dim appFileName As String = System.IO.Path.GetFileName(fileName)
                 If (appFileName.IndexOfAny(appPathInvlChars)) < 0 Then
-                    resBody = IO.File.ReadAllBytes(fileName)
+                    Try
+                        resBody = IO.File.ReadAllBytes(fileName)
+                    Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is UnauthorizedAccessException
+                        Status = "500 Internal Server Error"
+                        resBody = System.Text.Encoding.UTF8.GetBytes("Internal Server Error")
+                    End Try
                 Else
                     Status = "404 Not Found"
                     resBody = System.Text.Encoding.UTF8.GetBytes("Not Found")
                 End If
             Else
                 Status = "404 Not Found"
-                resBody = System.Text.Encoding.UTF8.GetBytes("<html><head><title>Error: HTTP 404 Not Found.</title></head><body><h1>HTTP 404 Not Found.</h1><hr><i>" & reqPath & "</i> はこのサーバー内に存在しませんでした。</body></html>")
+                resBody = System.Text.Encoding.UTF8.GetBytes("<html><head><title>Error: HTTP 404 Not Found.</title></head><body><h1>HTTP 404 Not Found.</h1><hr><i>" & System.Net.WebUtility.HtmlEncode(reqPath) & "</i> はこのサーバー内に存在しませんでした。</body></html>")
                 connectType = "text/html"
             End If
         Else
@@ -81,7 +88,7 @@ Public Class HTTPSv
             Dim re As Regex
             Dim match2 As Match
 
-            re = New Regex("charset\=(?<CharSet>.[a-z|A-Z|0-9].*?)[""|>]", RegexOptions.IgnoreCase)
+            re = New Regex("charset\=""?(?<CharSet>[a-z|A-Z|0-9].*?)[""|>]", RegexOptions.IgnoreCase)
             match2 = re.Match("" & ArtData)
             CharSet = match2.Groups("CharSet").ToString().ToUpper()
 
@@ -128,11 +135,11 @@ Public Class HTTPSv
                 End If
         End Select
 
-        SendData = "HTTP/1.1 " & Status & vbLf & _
-                   "Date: " & DateTime.UtcNow & vbLf & _
-                   "Server: " & Form1.SoftName & " " & Form1.SoftVer & vbLf & _
-                   "Connection: close" & vbLf & _
-                   "Content-Type: " & connectType & ";" & vbLf & vbLf
+        SendData = "HTTP/1.1 " & Status & vbCrLf & _
+                   "Date: " & DateTime.UtcNow.ToString("r") & vbCrLf & _
+                   "Server: " & Form1.SoftName & " " & Form1.SoftVer & vbCrLf & _
+                   "Connection: close" & vbCrLf & _
+                   "Content-Type: " & connectType & ";" & vbCrLf & vbCrLf
 
         Dim resHeadBytes() As Byte = System.Text.Encoding.UTF8.GetBytes(SendData)
 
@@ -143,6 +150,7 @@ Public Class HTTPSv
             ns.Write(resBody, 0, resBody.Length)
             ns.Flush()
         Catch e As IOException
+            Client.Close()
             Return
         End Try
 

@@ -139,13 +139,10 @@ Public Class App
             Dim all As New IO.MemoryStream()
             s.CopyTo(all)
             Dim bytes = all.ToArray()
-            Dim headEnd = 0
-            While Not (bytes(headEnd) = 10 AndAlso bytes(headEnd + 1) = 10)
-                headEnd += 1
-            End While
+            Dim headEnd = Text.Encoding.ASCII.GetString(bytes).IndexOf(vbCrLf & vbCrLf)
             Return New Response With {
-                .Status = Text.Encoding.ASCII.GetString(bytes, 0, Array.IndexOf(bytes, CByte(10))),
-                .Body = bytes.Skip(headEnd + 2).ToArray()}
+                .Status = Text.Encoding.ASCII.GetString(bytes, 0, Array.IndexOf(bytes, CByte(13))),
+                .Body = bytes.Skip(headEnd + 4).ToArray()}
         End Using
     End Function
 End Class

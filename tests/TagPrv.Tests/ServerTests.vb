@@ -23,6 +23,37 @@ Public Class ServerTests
         Dim climb = "/" & String.Concat(Enumerable.Repeat("..%2f", depth)) & "etc%2fpasswd"
         Assert.Equal("HTTP/1.1 404 Not Found", Fetch("/missing.css").Status)
         Assert.Equal("HTTP/1.1 404 Not Found", Fetch(climb).Status)
+        Dim markup = Fetch("/a<b>x</b>.html")
+        Assert.Equal("HTTP/1.1 404 Not Found", markup.Status)
+        Assert.Contains("<i>/a&lt;b&gt;x&lt;/b&gt;.html</i>", markup.Text())
+    End Sub
+
+    <Fact>
+    Public Sub LockedFileAnswers500AndIsServedOnceFree()
+        Dim file = IO.Path.Combine(Dir, "locked.css")
+        IO.File.WriteAllText(file, "p {}")
+        Using IO.File.Open(file, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None)
+            Assert.Equal("HTTP/1.1 500 Internal Server Error", Fetch("/locked.css").Status)
+        End Using
+        Assert.Equal("p {}", Fetch("/locked.css").Text())
+    End Sub
+
+    <Fact>
+    Public Sub ClientsAtOnceEachGetTheirOwnFile()
+        For i = 0 To 19
+            IO.File.WriteAllText(IO.Path.Combine(Dir, $"page{i}.txt"), $"page {i}")
+        Next
+        For round = 1 To 5
+            Dim got(19) As String
+            Dim start As New Threading.Barrier(20)
+            Dim clients = Enumerable.Range(0, 20).Select(Function(i) New Threading.Thread(Sub()
+                                                                                           start.SignalAndWait()
+                                                                                           got(i) = Fetch($"/page{i}.txt").Text()
+                                                                                       End Sub)).ToList()
+            clients.ForEach(Sub(t) t.Start())
+            clients.ForEach(Sub(t) t.Join())
+            Assert.Equal(Enumerable.Range(0, 20).Select(Function(i) $"page {i}"), got)
+        Next
     End Sub
 
     <Fact>
