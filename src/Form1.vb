@@ -226,6 +226,7 @@ Public Class Form1
         ' A missing value reads as Nothing and converts to 0. The stored DWORD is the version
         ' times 1000, as SetSave writes it, so 10000 shows as 10.
         curver = regver.GetValue(System.IO.Path.GetFileName(System.Windows.Forms.Application.ExecutablePath))
+        regver.Close()
         If Not (curver = 0) Then
             setting.IEV.Value = curver / 1000
         End If
@@ -236,6 +237,7 @@ Public Class Form1
         regbro = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Internet Explorer\Main\FeatureControl\FEATURE_GPU_RENDERING\")
         ' A missing value reads as 0 and leaves GPU acceleration unchecked.
         curcheck = regbro.GetValue(System.IO.Path.GetFileName(System.Windows.Forms.Application.ExecutablePath))
+        regbro.Close()
         setting.EnGPUAcc.Checked = curcheck <> 0
 
         Dim WinSetBin As String
@@ -309,6 +311,7 @@ Public Class Form1
             regbro = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Internet Explorer\Main\FeatureControl\FEATURE_GPU_RENDERING\")
             ' CheckState is written as its number: Unchecked 0, Checked 1, Indeterminate 2.
             regbro.SetValue(System.IO.Path.GetFileName(System.Windows.Forms.Application.ExecutablePath), setting.EnGPUAcc.CheckState, Microsoft.Win32.RegistryValueKind.DWord)
+            regbro.Close()
         End If
         If ((WinSetTim = 1) Or (WinSetTim = 3)) And (Mode = "set") Then
             If WinPosWor = 1 Then
@@ -322,14 +325,15 @@ Public Class Form1
                 My.Settings.WinSizeY = Me.ClientSize.Height
             End If
         End If
+        ' A minimized window's location and size are not its own, so they are not stored at exit.
         If ((WinSetTim = 2) Or (WinSetTim = 0)) And (Mode = "exit") Then
-            If WinPosWor = 1 Then
+            If WinPosWor = 1 And Me.WindowState <> FormWindowState.Minimized Then
                 My.Settings.WinPosX = Me.Location.X
                 My.Settings.WinPosY = Me.Location.Y
             End If
         End If
         If ((WinSetTim = 1) Or (WinSetTim = 0)) And (Mode = "exit") Then
-            If WinSizWor = 1 Then
+            If WinSizWor = 1 And Me.WindowState <> FormWindowState.Minimized Then
                 My.Settings.WinSizeX = Me.ClientSize.Width
                 My.Settings.WinSizeY = Me.ClientSize.Height
             End If
@@ -407,34 +411,41 @@ Public Class Form1
             FWtTimeOld = FWtTime
             FWtTime = File.GetLastWriteTime(FileWatchPath)
             If Not FWtTime = FWtTimeOld Then
-                Dim CharSet As String = "UTF-8"
-                If Dialog2.CharSet.Text = "auto" Then
-                    Dim ChkData As String = File.ReadAllText(FileWatchPath)
-                    ' Takes the text after "charset=" up to a quote, bar or ">". For example,
-                    ' content="text/html; charset=Shift_JIS" yields SHIFT_JIS. With no match the
-                    ' group is empty, and the Case Else below falls back to UTF-8.
-                    Dim CfRgx As New System.Text.RegularExpressions.Regex("charset\=(?<CharSet>.[a-z|A-Z|0-9].*?)[""|>]", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
-                    Dim CfRes As System.Text.RegularExpressions.Match = CfRgx.Match("" & ChkData)
-                    CharSet = CfRes.Groups("CharSet").ToString.ToUpper
-                Else
-                    CharSet = Dialog2.CharSet.Text.ToUpper
-                End If
-                ' Case labels must match the upper-cased text exactly. Any other name is read as
-                ' UTF-8.
-                Select Case (CharSet)
-                    Case "EUC-JP"
-                        HTTPSv.ArtData = File.ReadAllText(FileWatchPath, System.Text.Encoding.GetEncoding(51932))
-                    Case "SHIFT_JIS"
-                        HTTPSv.ArtData = File.ReadAllText(FileWatchPath, System.Text.Encoding.GetEncoding(932))
-                    Case "UTF-8"
-                        HTTPSv.ArtData = File.ReadAllText(FileWatchPath, System.Text.Encoding.UTF8)
-                    Case "ISO-2022-JP", "JIS(ISO-2022-JP)"
-                        HTTPSv.ArtData = File.ReadAllText(FileWatchPath, System.Text.Encoding.GetEncoding(50220))
-                    Case Else
-                        CharSet = "UTF-8"
-                        HTTPSv.ArtData = File.ReadAllText(FileWatchPath, System.Text.Encoding.UTF8)
-                End Select
-                Atobi = True
+                Try
+                    Dim CharSet As String = "UTF-8"
+                    If Dialog2.CharSet.Text = "auto" Then
+                        Dim ChkData As String = File.ReadAllText(FileWatchPath)
+                        ' Takes the text after "charset=" and an optional quote, up to a quote, bar
+                        ' or ">". For example, content="text/html; charset=Shift_JIS" and
+                        ' charset="Shift_JIS" both yield SHIFT_JIS. With no match the group is
+                        ' empty, and the Case Else below falls back to UTF-8.
+                        Dim CfRgx As New System.Text.RegularExpressions.Regex("charset\=""?(?<CharSet>[a-z|A-Z|0-9].*?)[""|>]", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+                        Dim CfRes As System.Text.RegularExpressions.Match = CfRgx.Match("" & ChkData)
+                        CharSet = CfRes.Groups("CharSet").ToString.ToUpper
+                    Else
+                        CharSet = Dialog2.CharSet.Text.ToUpper
+                    End If
+                    ' Case labels must match the upper-cased text exactly. Any other name is read as
+                    ' UTF-8.
+                    Select Case (CharSet)
+                        Case "EUC-JP"
+                            HTTPSv.ArtData = File.ReadAllText(FileWatchPath, System.Text.Encoding.GetEncoding(51932))
+                        Case "SHIFT_JIS"
+                            HTTPSv.ArtData = File.ReadAllText(FileWatchPath, System.Text.Encoding.GetEncoding(932))
+                        Case "UTF-8"
+                            HTTPSv.ArtData = File.ReadAllText(FileWatchPath, System.Text.Encoding.UTF8)
+                        Case "ISO-2022-JP", "JIS(ISO-2022-JP)"
+                            HTTPSv.ArtData = File.ReadAllText(FileWatchPath, System.Text.Encoding.GetEncoding(50220))
+                        Case Else
+                            CharSet = "UTF-8"
+                            HTTPSv.ArtData = File.ReadAllText(FileWatchPath, System.Text.Encoding.UTF8)
+                    End Select
+                    Atobi = True
+                Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is UnauthorizedAccessException
+                    ' A deleted or locked file keeps the last preview. Clearing FWtTime makes the
+                    ' next tick try again.
+                    FWtTime = ""
+                End Try
             End If
         End If
         If Atobi = True Then

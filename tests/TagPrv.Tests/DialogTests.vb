@@ -2,9 +2,12 @@ Public Class DialogTests
     Inherits App
     Implements IDisposable
 
-    ''' <summary>After each test: back to clipboard watch mode.</summary>
+    ''' <summary>After each test: back to clipboard watch mode, with FileWatchStart enabled again.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        Ui(Sub() Form.FileWatchStatus = False)
+        Ui(Sub()
+               Form.FileWatchStatus = False
+               Form.ClipLoad()
+           End Sub)
     End Sub
 
     <Fact>
@@ -61,6 +64,14 @@ Public Class DialogTests
         Ui(Sub() Form.ClipLoad())
         Assert.Contains("<p>書き換えた文書</p>", Fetch("/").Text(932))
 
+        ' The HTML5 form, with the name in quotes.
+        IO.File.WriteAllText(file, "<meta charset=""Shift_JIS""><p>新しい形の文書</p>", sjis)
+        IO.File.SetLastWriteTime(file, Date.Now.AddSeconds(10))
+        Ui(Sub() Form.ClipLoad())
+        page = Fetch("/").Text(932)
+        Assert.Contains("charset=SHIFT_JIS""", page)
+        Assert.Contains("<p>新しい形の文書</p>", page)
+
         Clip("<u>clipboard again</u>")
         Ui(Sub()
                Form.FileWatchStop.PerformClick()
@@ -76,6 +87,26 @@ Public Class DialogTests
         WatchFile(file, "EUC-JP")
         Ui(Sub() Form.ClipLoad())
         Assert.Contains("<p>指定した文字コード</p>", Fetch("/").Text())
+    End Sub
+
+    <Fact>
+    Public Sub DeletedOrLockedWatchedFileKeepsThePreviewUntilItCanBeRead()
+        Dim file = IO.Path.Combine(Dir, "watch-gone.html")
+        IO.File.WriteAllText(file, "<p>first</p>")
+        WatchFile(file, "UTF-8")
+        Ui(Sub() Form.ClipLoad())
+        IO.File.Delete(file)
+        Ui(Sub() Form.ClipLoad())
+        Assert.Contains("<p>first</p>", Fetch("/").Text())
+        Using editor = IO.File.Open(file, IO.FileMode.CreateNew, IO.FileAccess.Write, IO.FileShare.None)
+            Dim bytes = Text.Encoding.UTF8.GetBytes("<p>second</p>")
+            editor.Write(bytes, 0, bytes.Length)
+            editor.Flush()
+            Ui(Sub() Form.ClipLoad())
+            Assert.Contains("<p>first</p>", Fetch("/").Text())
+        End Using
+        Ui(Sub() Form.ClipLoad())
+        Assert.Contains("<p>second</p>", Fetch("/").Text())
     End Sub
 
     <Fact>
