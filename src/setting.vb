@@ -21,7 +21,7 @@ Public Class setting
         Dim ofd As OpenFileDialog
         ofd = New OpenFileDialog()
         ofd.FileName = "template.html"
-        ofd.InitialDirectory = Environment.SpecialFolder.MyComputer
+        ofd.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyComputer)
         ofd.Filter = "HTML(*.html;*.htm)|*.html;*.htm|Text(*.txt)|*.txt|すべてのファイル(*.*)|*.*"
         ofd.FilterIndex = 1
         ofd.Title = "ヘッダーファイルを開く"
@@ -80,9 +80,9 @@ Public Class setting
 
 
     Private Sub OK_Button_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        ' AndAlso is required: the comparison converts the text to a number, so it must only run
-        ' after IsNumeric has accepted it.
-        If IsNumeric(SvP.Text) AndAlso SvP.Text < 65536 Then
+        ' AndAlso is required: the comparisons convert the text to a number, so they must only run
+        ' after IsNumeric has accepted it. Negative numbers and fractions are refused.
+        If IsNumeric(SvP.Text) AndAlso SvP.Text >= 0 AndAlso SvP.Text < 65536 AndAlso Int(SvP.Text) = SvP.Text Then
             ' OK_Button sets no DialogResult of its own, so that a bad port keeps the dialog open;
             ' OK is assigned here for the caller to see it.
             DialogResult = Windows.Forms.DialogResult.OK
@@ -159,7 +159,7 @@ Public Class setting
         Dim ofd As OpenFileDialog
         ofd = New OpenFileDialog()
         ofd.FileName = ""
-        ofd.InitialDirectory = Environment.SpecialFolder.MyComputer
+        ofd.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyComputer)
         ofd.Filter = "実行可能ファイル|*.exe|すべてのファイル(*.*)|*.*"
         ofd.FilterIndex = 1
         ofd.Title = "指定するブラウザの選択"
