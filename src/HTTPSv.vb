@@ -5,13 +5,13 @@ Imports System.Text.RegularExpressions
 Public Class HTTPSv
 
     Public SendData As String
-    Public ResHead As String
+    Public ReqHead As String
     Public IndexStr As String
     Public Shared ArtData As String
 
     Private Client As TcpClient
-    Public Sub New(ByVal CliPos As TcpClient)
-        Client = CliPos
+    Public Sub New(ByVal AcceptedClient As TcpClient)
+        Client = AcceptedClient
         Dim th As New System.Threading.Thread(AddressOf Me.HTTPSend)
         th.Start()
     End Sub
@@ -23,23 +23,23 @@ Public Class HTTPSv
         Dim ns As NetworkStream = Client.GetStream()
         '要求を受信する
         Dim resBody() As Byte
-        Dim connectType As String
+        Dim contentType As String
         Try
-            Dim resBytes(1024) As Byte
-            Dim resSize As Integer = ns.Read(resBytes, 0, resBytes.Length)
-            ResHead = System.Text.Encoding.GetEncoding(932).GetString(resBytes, 0, resSize)
+            Dim reqBytes(1024) As Byte
+            Dim reqSize As Integer = ns.Read(reqBytes, 0, reqBytes.Length)
+            ReqHead = System.Text.Encoding.GetEncoding(932).GetString(reqBytes, 0, reqSize)
         Catch e As IOException
             Client.Close()
             Return
         End Try
 
         Dim reReq As New Regex("^GET(?<url>.*?)HTTP")
-        Dim reqMatch = reReq.Match(ResHead)
+        Dim reqMatch = reReq.Match(ReqHead)
 
         '取得するファイルのパスを取得
         Dim reqPath = reqMatch.Groups("url").Value.Trim()
         Dim Status = "200 OK"
-        If ResHead.Length = 0 Then
+        If ReqHead.Length = 0 Then
             Client.Close()
             Return
         End If
@@ -49,14 +49,14 @@ Public Class HTTPSv
             fileName = System.Uri.UnescapeDataString(fileName) 'エスケープ解除
             If IsUnderBase(My.Settings.CurDir, fileName) AndAlso System.IO.File.Exists(fileName) Then
 
-                connectType = "application/octet-stream"
+                contentType = "application/octet-stream"
                 Dim regSubKey As Microsoft.Win32.RegistryKey = _
                     Microsoft.Win32.Registry.ClassesRoot.OpenSubKey( _
                         System.IO.Path.GetExtension(fileName))
                 If regSubKey IsNot Nothing Then
                     Dim obj As Object = regSubKey.GetValue("Content Type")
                     If obj IsNot Nothing Then
-                        connectType = CStr(obj)
+                        contentType = CStr(obj)
                     End If
                 End If
                 Dim appPathInvlChars() As Char = System.IO.Path.GetInvalidFileNameChars()
@@ -75,22 +75,22 @@ Public Class HTTPSv
             Else
                 Status = "404 Not Found"
                 resBody = System.Text.Encoding.UTF8.GetBytes("<html><head><title>Error: HTTP 404 Not Found.</title></head><body><h1>HTTP 404 Not Found.</h1><hr><i>" & System.Net.WebUtility.HtmlEncode(reqPath) & "</i> はこのサーバー内に存在しませんでした。</body></html>")
-                connectType = "text/html"
+                contentType = "text/html"
             End If
         Else
 
 
             'index
-            connectType = "text/html"
+            contentType = "text/html"
             Dim CharSet As String = "UTF-8"
 
             '先にインデックスをレンダリングして、文字エンコーディングを決定する
             Dim re As Regex
-            Dim match2 As Match
+            Dim charsetMatch As Match
 
             re = New Regex("charset\=""?(?<CharSet>[a-z|A-Z|0-9].*?)[""|>]", RegexOptions.IgnoreCase)
-            match2 = re.Match("" & ArtData)
-            CharSet = match2.Groups("CharSet").ToString().ToUpper()
+            charsetMatch = re.Match("" & ArtData)
+            CharSet = charsetMatch.Groups("CharSet").ToString().ToUpper()
 
             Select Case CharSet
                 Case "EUC-JP"
@@ -139,7 +139,7 @@ Public Class HTTPSv
                    "Date: " & DateTime.UtcNow.ToString("r") & vbCrLf & _
                    "Server: " & Form1.SoftName & " " & Form1.SoftVer & vbCrLf & _
                    "Connection: close" & vbCrLf & _
-                   "Content-Type: " & connectType & ";" & vbCrLf & vbCrLf
+                   "Content-Type: " & contentType & ";" & vbCrLf & vbCrLf
 
         Dim resHeadBytes() As Byte = System.Text.Encoding.UTF8.GetBytes(SendData)
 
