@@ -155,7 +155,6 @@ Public Class setting
     ''' Returns "" on cancel, so the callers keep the existing path.
     ''' </summary>
     Public Function BrowserSelect() As String
-        Dim BroFnm As String
         Dim ofd As OpenFileDialog
         ofd = New OpenFileDialog()
         ofd.FileName = ""
@@ -166,8 +165,7 @@ Public Class setting
         ofd.Multiselect = False
         ofd.RestoreDirectory = True
         If ofd.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            BroFnm = ofd.FileName
-            Return BroFnm
+            Return ofd.FileName
         Else
             Return ""
         End If
