@@ -48,7 +48,7 @@ Public Class Form1
 
         Dim NowURL As String = ""
         If Not IsNothing(IE.Document) Then
-            NowURL = "" & IE.Document.Url.ToString
+            NowURL = IE.Document.Url.ToString
         End If
         ' Only the served preview page gets the IEDocScroll offset back. Pages reached through
         ' links keep their own scroll.
@@ -98,15 +98,13 @@ Public Class Form1
         Dialog1.ShowDialog()
     End Sub
     Private Sub Form1_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        Dim HNote As System.Drawing.Icon
-        HNote = My.Resources.MainIcon
-        Me.Icon = HNote
+        Me.Icon = My.Resources.MainIcon
         ' Settings must be reloaded before the port is read into SrvAddr and before the server
         ' thread starts.
         SetLoad()
         SoftVer = My.Application.Info.Version.ToString
-        SoftName = My.Application.Info.Title.ToString
-        SoftCopy = My.Application.Info.Copyright.ToString
+        SoftName = My.Application.Info.Title
+        SoftCopy = My.Application.Info.Copyright
 
         SrvAddr = "http://127.0.0.1:" & My.Settings.ServPort & "/"
         ' The apartment state can only be set before Start.
@@ -144,11 +142,9 @@ Public Class Form1
     End Sub
 
     Private Sub PresetWindowSize(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click, ToolStripMenuItem4.Click, ToolStripMenuItem5.Click, ToolStripMenuItem6.Click, ToolStripMenuItem7.Click, ToolStripMenuItem8.Click, ToolStripMenuItem9.Click, ToolStripMenuItem10.Click, ToolStripMenuItem11.Click
-        Dim tmp As ToolStripMenuItem
-        tmp = CType(sender, ToolStripMenuItem)
         ' The menu text is the target client width, so "1366" gives 1366 px. -1 keeps the current
         ' height, and text that is not a number throws.
-        SizeChg(CType(tmp.Text, Integer), -1)
+        SizeChg(CType(sender, ToolStripMenuItem).Text, -1)
     End Sub
     Private Sub RefFloat(sender As Object, e As EventArgs) Handles RefTs.Click
         My.Settings.WinToF = 1
@@ -211,12 +207,12 @@ Public Class Form1
         setting.ChkIP.SelectedIndex = My.Settings.ChkIP
         setting.AccIP.Text = My.Settings.AccIP
         setting.NavOrRef.Checked = My.Settings.NavOrRef
-        setting.IEV.Maximum = IE.Version.Major.ToString
+        setting.IEV.Maximum = IE.Version.Major
         ' Below version 7 the range is pinned to the installed version and the control is
         ' disabled.
-        If Int(IE.Version.Major.ToString) < 7 Then
-            setting.IEV.Maximum = IE.Version.Major.ToString
-            setting.IEV.Minimum = IE.Version.Major.ToString
+        If IE.Version.Major < 7 Then
+            setting.IEV.Maximum = IE.Version.Major
+            setting.IEV.Minimum = IE.Version.Major
             setting.IEV.Enabled = False
         End If
 
@@ -266,7 +262,6 @@ Public Class Form1
     Public Function SetSave(ByVal Mode As String) As Boolean
         Dim WinSetWor As Integer
         Dim WinPosWor, WinSizWor As Integer
-        WinPosWor = WinSizWor = 0
         If setting.WinPosEn.Checked = True Then
             WinPosWor = 1
         Else
@@ -345,10 +340,9 @@ Public Class Form1
     End Function
 
     Public Function SvSetup() As String
-        Dim li As System.Net.Sockets.TcpListener = Nothing
         ' The port is read once when the thread starts. Neither this listener nor SrvAddr is
         ' rebuilt when ServPort changes later.
-        li = New System.Net.Sockets.TcpListener(System.Net.IPAddress.Any, My.Settings.ServPort)
+        Dim li As New System.Net.Sockets.TcpListener(System.Net.IPAddress.Any, My.Settings.ServPort)
         Try
             '待ち受け開始
             li.Start()
@@ -387,7 +381,7 @@ Public Class Form1
     ''' Runs on every ClTimer tick and once from Form1_Shown.
     ''' </summary>
     Public Function ClipLoad() As Boolean Handles ClTimer.Tick
-        Dim Atobi As Boolean = False
+        Dim NeedReload As Boolean = False
         If FileWatchStatus = False Then
             FileWatchStop.Enabled = False
             FileWatchStart.Enabled = True
@@ -398,7 +392,7 @@ Public Class Form1
                 ClipData = Clipboard.GetDataObject.GetData(DataFormats.Text)
                 HTTPSv.ArtData = ClipData
                 If Not ClipData = ClipDataOld Then
-                    Atobi = True
+                    NeedReload = True
                 End If
             End If
 
@@ -440,7 +434,7 @@ Public Class Form1
                             CharSet = "UTF-8"
                             HTTPSv.ArtData = File.ReadAllText(FileWatchPath, System.Text.Encoding.UTF8)
                     End Select
-                    Atobi = True
+                    NeedReload = True
                 Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is UnauthorizedAccessException
                     ' A deleted or locked file keeps the last preview. Clearing FWtTime makes the
                     ' next tick try again.
@@ -448,7 +442,7 @@ Public Class Form1
                 End Try
             End If
         End If
-        If Atobi = True Then
+        If NeedReload = True Then
             Dim NowURL As String = ""
             If Not IsNothing(IE.Document) Then
                 NowURL = IE.Document.Url.ToString
@@ -531,21 +525,15 @@ Public Class Form1
         If Not My.Settings.ExBr1 & My.Settings.ExBr2 & My.Settings.ExBr3 = "" Then
             If File.Exists(My.Settings.ExBr1) Then
                 ExBrB1.Enabled = True
-                Dim ExicoNm As System.Drawing.Icon
-                ExicoNm = System.Drawing.Icon.ExtractAssociatedIcon(My.Settings.ExBr1)
-                ExBrB1.Image = ExicoNm.ToBitmap
+                ExBrB1.Image = System.Drawing.Icon.ExtractAssociatedIcon(My.Settings.ExBr1).ToBitmap
             End If
             If File.Exists(My.Settings.ExBr2) Then
                 ExBrB2.Enabled = True
-                Dim ExicoNm As System.Drawing.Icon
-                ExicoNm = System.Drawing.Icon.ExtractAssociatedIcon(My.Settings.ExBr2)
-                ExBrB2.Image = ExicoNm.ToBitmap
+                ExBrB2.Image = System.Drawing.Icon.ExtractAssociatedIcon(My.Settings.ExBr2).ToBitmap
             End If
             If File.Exists(My.Settings.ExBr3) Then
                 ExBrB3.Enabled = True
-                Dim ExicoNm As System.Drawing.Icon
-                ExicoNm = System.Drawing.Icon.ExtractAssociatedIcon(My.Settings.ExBr3)
-                ExBrB3.Image = ExicoNm.ToBitmap
+                ExBrB3.Image = System.Drawing.Icon.ExtractAssociatedIcon(My.Settings.ExBr3).ToBitmap
             End If
         End If
         Return True
